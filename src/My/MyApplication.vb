@@ -24,7 +24,7 @@ Partial Friend Class MyApplication
                 ' path match ignore case.
                 If System.IO.Path.GetDirectoryName(asm.Location).ToUpper <> My.Application.Info.DirectoryPath.ToUpper Then Continue For
                 ' Skips the main executable, so only its companion libraries appear.
-                If asm.Location.ToUpper = Main.EXEPath.ToUpper Then Continue For
+                If asm.Location.ToUpper = My.Forms.Main.EXEPath.ToUpper Then Continue For
                 .AppendText("Loaded Assembly:   " & asm.ToString & vbNewLine)
             Next
 
@@ -48,8 +48,8 @@ Partial Friend Class MyApplication
         End With
         ' Without this the app shuts down once the handler returns.
         e.ExitApplication = False
-        err_form.Size = Main.Size
-        Main.Controls.Add(err_form)
+        err_form.Size = My.Forms.Main.Size
+        My.Forms.Main.Controls.Add(err_form)
         err_form.Dock = DockStyle.Fill
         ' Docked to fill, it must sit above the form's other controls to be seen.
         err_form.BringToFront()
