@@ -89,7 +89,7 @@ Public Class MainTests
         Dim Expected() As FastColoredTextBoxNS.Language = {FastColoredTextBoxNS.Language.CSharp, FastColoredTextBoxNS.Language.VB,
             FastColoredTextBoxNS.Language.HTML, FastColoredTextBoxNS.Language.XML, FastColoredTextBoxNS.Language.SQL,
             FastColoredTextBoxNS.Language.PHP, FastColoredTextBoxNS.Language.JS, FastColoredTextBoxNS.Language.Lua}
-        For I As Integer = Expected.Length - 1 To 0 Step -1
+        For I As Integer = 0 To Expected.Length - 1
             M.MenuItem2.MenuItems(I).PerformClick()
             Assert.Equal(Expected(I), M.FastColoredTextBox1.Language)
         Next
