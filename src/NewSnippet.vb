@@ -3,8 +3,8 @@ Imports System.IO
 Public Class NewSnippet
     'List the categories, as the snippet tree shows them.
     Private Sub NewSnippet_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        For Each cat As String In Directory.GetDirectories(Main.SnippetsFolder)
-            ListBox1.Items.Add(My.Computer.FileSystem.GetName(cat))
+        For Each cat As TreeNode In Main.TreeView1.Nodes
+            ListBox1.Items.Add(cat.Text)
         Next
     End Sub
 
