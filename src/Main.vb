@@ -32,9 +32,9 @@ Public Class Main
     Public Shared Sub ActivatePrevInstance()
         Dim PrevHwnd As Long
         Dim wasIcon As Long
-        Dim MyProc As New Process
+        Dim MyProc As Process = Array.Find(Process.GetProcessesByName(Process.GetCurrentProcess.ProcessName), Function(P) P.Id <> Process.GetCurrentProcess.Id)
 
-        PrevHwnd = MyProc.MainWindowHandle.ToInt32
+        If MyProc IsNot Nothing Then PrevHwnd = MyProc.MainWindowHandle.ToInt32
 
         ' A zero handle means there is no window to bring forward, and this instance keeps
         ' running.
@@ -80,10 +80,10 @@ Public Class Main
     'Language Changing codes and Shortcuts.
     Private Sub MenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem3.Click
         ' Enabled is off during the switch, so the TextChanged check ignores any change raised
-        ' meanwhile. The editor is left enabled afterwards whatever node is selected.
+        ' meanwhile. Afterwards the editor is enabled only while a snippet is selected.
         FastColoredTextBox1.Enabled = False
         FastColoredTextBox1.Language = FastColoredTextBoxNS.Language.CSharp
-        FastColoredTextBox1.Enabled = True
+        FastColoredTextBox1.Enabled = SelectedNode IsNot Nothing AndAlso SelectedNode.SelectedImageIndex = 1
     End Sub
 
     Private Sub MenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem4.Click
@@ -179,6 +179,7 @@ Public Class Main
         IL.Images.Add("Item", Me.Icon)
         TreeView1.ImageList = IL
         TreeView1.Nodes.Clear()
+        SelectedNode = Nothing
         If Not (Directory.Exists(SnippetsFolder)) Then
             Directory.CreateDirectory(SnippetsFolder)
         End If
@@ -237,8 +238,8 @@ Public Class Main
             If Not (Directory.Exists(SnippetsFolder & "\Imported\")) Then
                 Directory.CreateDirectory(SnippetsFolder & "\Imported\")
             End If
-            'Copy the Selected File.
-            File.Copy([OF].FileName, SnippetsFolder & "\Imported\" & My.Computer.FileSystem.GetName([OF].FileName))
+            'Copy the Selected File. It is read before the write, so a file copied onto itself keeps its text.
+            File.WriteAllBytes(SnippetsFolder & "\Imported\" & My.Computer.FileSystem.GetName([OF].FileName), File.ReadAllBytes([OF].FileName))
             RebuildSnippetList()
         End If
     End Sub
@@ -256,7 +257,7 @@ Public Class Main
         ' A snippet's file path is SnippetsFolder, then the parent category's text, then the node
         ' text plus ".cdbf". Renaming nodes without renaming files breaks this.
         If SelectedNode IsNot Nothing AndAlso SelectedNode.SelectedImageIndex = 1 Then
-            File.Copy(SnippetsFolder & "\" & SelectedNode.Parent.Text & "\" & SelectedNode.Text & ".cdbf", Filename)
+            File.WriteAllBytes(Filename, File.ReadAllBytes(SnippetsFolder & "\" & SelectedNode.Parent.Text & "\" & SelectedNode.Text & ".cdbf"))
         End If
     End Sub
 
@@ -341,8 +342,8 @@ Public Class Main
             End If
             For Each FI As String In System.IO.Directory.GetFiles(FBD.SelectedPath, "*.cdbf")
                 ' Only .cdbf files at the top of the chosen folder are copied. A name that already
-                ' exists in Imported throws.
-                File.Copy(FI, SnippetsFolder & "\Imported\" & My.Computer.FileSystem.GetName(FI))
+                ' exists in Imported is replaced.
+                File.WriteAllBytes(SnippetsFolder & "\Imported\" & My.Computer.FileSystem.GetName(FI), File.ReadAllBytes(FI))
             Next
         End If
         ' The list is rebuilt even when the dialog is cancelled.
@@ -356,9 +357,9 @@ Public Class Main
 
         If FBD.ShowDialog = Windows.Forms.DialogResult.OK Then
             ' Every category is flattened into one target folder. Two snippets with the same file
-            ' name in different categories collide, and the second copy throws.
+            ' name in different categories collide, and the later copy replaces the earlier one.
             For Each FI As String In Directory.GetFiles(SnippetsFolder, "*.cdbf", System.IO.SearchOption.AllDirectories)
-                File.Copy(FI, Path.Combine(FBD.SelectedPath, My.Computer.FileSystem.GetName(FI)))
+                File.WriteAllBytes(Path.Combine(FBD.SelectedPath, My.Computer.FileSystem.GetName(FI)), File.ReadAllBytes(FI))
             Next
 
         End If

@@ -60,6 +60,10 @@ Public Class MainTests
         M.SaveToolStripButton.PerformClick()
         Assert.Equal("Print bye", File.ReadAllText(Path.Combine(Folder, "Tools", "Hello.cdbf")))
         Assert.StartsWith("Last saved Hello at ", M.ToolStripLabel1.Text)
+        'After a rebuild no snippet is selected, so saving writes nothing.
+        M.MenuItem20.PerformClick()
+        M.SaveToolStripButton.PerformClick()
+        Assert.Equal("Print bye", File.ReadAllText(Path.Combine(Folder, "Tools", "Hello.cdbf")))
     End Sub
 
     <Theory>
@@ -79,6 +83,7 @@ Public Class MainTests
         M.SingleExport(Path.Combine(Folder, "Category.cdbf"))
         Assert.False(File.Exists(Path.Combine(Folder, "Category.cdbf")))
         M.TreeView1.SelectedNode = Node(M, "Tools", "Hello")
+        File.WriteAllText(Path.Combine(Folder, "Out.cdbf"), "Old")
         M.SingleExport(Path.Combine(Folder, "Out.cdbf"))
         Assert.Equal("Print hello", File.ReadAllText(Path.Combine(Folder, "Out.cdbf")))
     End Sub
@@ -155,6 +160,16 @@ Public Class MainTests
         Assert.NotEqual("", S.Label2.Text)
         Assert.Equal({"True", "", "False"}, File.ReadAllLines(SettingsFile))
         S.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ErrorReportCoversTheWindowAlsoWithAnAssemblyThatHasNoFile()
+        Dim M As Main = OpenMain()
+        Reflection.Emit.AssemblyBuilder.DefineDynamicAssembly(New Reflection.AssemblyName("InMemory"), Reflection.Emit.AssemblyBuilderAccess.Run)
+        Dim App As Object = Coders_Digi_Book.My.MyProject.Application
+        App.GetType().GetMethod("MyApplication_UnhandledException", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(App,
+            {Nothing, New Microsoft.VisualBasic.ApplicationServices.UnhandledExceptionEventArgs(True, New Exception("Boom"))})
+        Assert.Contains("Boom", M.Controls.OfType(Of ErrorHandles).Single().TextBox1.Text)
     End Sub
 
     <Fact>

@@ -22,7 +22,7 @@ Partial Friend Class MyApplication
             For Each asm As System.Reflection.Assembly In asms
                 ' Only libraries loaded from the app's own folder are listed; ToUpper makes the
                 ' path match ignore case.
-                If System.IO.Path.GetDirectoryName(asm.Location).ToUpper <> My.Application.Info.DirectoryPath.ToUpper Then Continue For
+                If asm.IsDynamic OrElse asm.Location = "" OrElse System.IO.Path.GetDirectoryName(asm.Location).ToUpper <> My.Application.Info.DirectoryPath.ToUpper Then Continue For
                 ' Skips the main executable, so only its companion libraries appear.
                 If asm.Location.ToUpper = My.Forms.Main.EXEPath.ToUpper Then Continue For
                 .AppendText("Loaded Assembly:   " & asm.ToString & vbNewLine)
