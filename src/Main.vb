@@ -4,7 +4,7 @@ Public Class Main
     Dim IsInitializing As Boolean
     Public SnippetsFolder As String = Application.StartupPath & "\Snippets\"
     Public RelativeFolder As Boolean = File.ReadAllLines(Application.StartupPath & "\Settings.cdbs")(0)
-    Public AutoSave As Boolean = CBool(File.ReadAllLines(Application.StartupPath & "\Settings.cdbs")(2))
+    Public AutoSave As Boolean = File.ReadAllLines(Application.StartupPath & "\Settings.cdbs")(2)
     'Part of our drag animation.
     Private Const WM_NCLBUTTONDOWN As Long = &HA1
     Private Const WM_NCLBUTTONUP As Long = &HA0
@@ -15,7 +15,7 @@ Public Class Main
 
     Public SelectedNode As TreeNode
     Private dragging As Boolean
-    Public Shared Function IsAlreadyOpen(ByVal sApp As [String]) As Boolean
+    Public Shared Function IsAlreadyOpen(ByVal sApp As String) As Boolean
         Dim Processes() As Process
         Processes = Process.GetProcessesByName(sApp)
         ' The running instance is included in the count, so more than one means another process
