@@ -1,4 +1,4 @@
-'The jobs of the main window and its dialogs, through the real forms.
+'What the main window and its dialogs do, through the real forms.
 Public Class MainTests
     Implements IDisposable
 
